@@ -177,8 +177,9 @@ Public Class FrontDesk_PackageRate
 
             Response.Flush()
 
-            'Ends the response to the rest of the page will not be executed
-            Response.End()
+            'Ends the response so the rest of the page is not sent
+            Response.SuppressContent = True
+            Context.ApplicationInstance.CompleteRequest()
 
         Catch ex As Exception
 

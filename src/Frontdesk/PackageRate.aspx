@@ -10,6 +10,8 @@
     <link href="../Style/ApDefault.css" rel="stylesheet" type="text/css" />
     <link href="../Style/ButtonStyle.css" rel="stylesheet" type="text/css" />
     <link href="../Style/jquery.autocomplete.css" rel="stylesheet" type="text/css" />
+    <script src="../node_modules/jquery/dist/jquery.min.js" type="text/javascript"></script>
+    <script src="../Scripts/Common.js" type="text/javascript"></script>
 </head>
 <body>
     <form id="frmDoctorSearch" runat="server">
