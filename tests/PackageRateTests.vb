@@ -8,6 +8,7 @@ Imports Xunit
 ' Drives the Package Rate screen over HTTP as the browser does, against the started site and its database
 Public Class PackageRateTests
     Const PageUrl As String = "http://127.0.0.1:8080/FrontDesk/PackageRate.aspx"
+    Const TenMorePackages As String = "INSERT INTO PACKAGEMASTER SELECT 'Q' || g, 'Pack ' || lpad(g::text, 2, '0'), 'A' || g, g * 100, '', 1, 'Days' FROM generate_series(1, 10) g"
     Shared ReadOnly Site As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "src")
     ReadOnly client As New HttpClient
     ReadOnly fields As New Dictionary(Of String, String)
@@ -108,7 +109,7 @@ Public Class PackageRateTests
 
     <Fact>
     Public Sub PagerShowsTheRestOnPageTwo()
-        Sql("INSERT INTO PACKAGEMASTER SELECT 'Q' || g, 'Pack ' || lpad(g::text, 2, '0'), 'A' || g, g * 100, '', 1, 'Days' FROM generate_series(1, 10) g")
+        Sql(TenMorePackages)
         Open()
         Dim body As String = Search()
         Assert.Contains("Page$2", body)
@@ -141,7 +142,7 @@ Public Class PackageRateTests
 
     <Fact>
     Public Sub ExportSendsEveryMatchingPackageAsAnAttachment()
-        Sql("INSERT INTO PACKAGEMASTER SELECT 'Q' || g, 'Pack ' || lpad(g::text, 2, '0'), 'A' || g, g * 100, '', 1, 'Days' FROM generate_series(1, 10) g")
+        Sql(TenMorePackages)
         Open()
         Search()
         Dim answer As HttpResponseMessage = Post("btnExportExcel", throughPanel:=False)
