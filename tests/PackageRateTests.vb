@@ -10,6 +10,7 @@ Public Class PackageRateTests
     Const PageUrl As String = "http://127.0.0.1:8080/FrontDesk/PackageRate.aspx"
     Const TenMorePackages As String = "INSERT INTO PACKAGEMASTER SELECT 'Q' || g, 'Pack ' || lpad(g::text, 2, '0'), 'A' || g, g * 100, '', 1, 'Days' FROM generate_series(1, 10) g"
     Shared ReadOnly Site As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "src")
+    Shared ReadOnly Connection As String = XDocument.Load(Path.Combine(Site, "Web.config"))...<connectionStrings>.<add>.@connectionString
     ReadOnly client As New HttpClient
     ReadOnly fields As New Dictionary(Of String, String)
 
@@ -19,8 +20,7 @@ Public Class PackageRateTests
     End Sub
 
     Private Shared Sub Sql(ByVal text As String)
-        Dim connection As String = XDocument.Load(Path.Combine(Site, "Web.config"))...<connectionStrings>.<add>.@connectionString
-        Using con As New NpgsqlConnection(connection)
+        Using con As New NpgsqlConnection(Connection)
             con.Open()
             Using cmd As New NpgsqlCommand(text, con)
                 cmd.ExecuteNonQuery()
