@@ -107,6 +107,8 @@ Public Class FrontDesk_PackageRate
 
             _grenscript.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
             _grenscript.RunScript(Me, "ShowError('Warning','Failed to search packages');", False)
+            'The export, with paging off, must not send the grid as it stood: it reports the failure
+            If Not grdPackageSearch.AllowPaging Then Throw
 
         End Try
     End Sub
@@ -184,6 +186,11 @@ Public Class FrontDesk_PackageRate
         Catch ex As Exception
 
             _grenscript.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+
+            'Sends the page back in place of the download, with the failure shown
+            Response.ClearHeaders()
+            Response.Clear()
+            _grenscript.RunScript(Me, "ShowError('Warning','Failed to export packages');", True)
 
         End Try
     End Sub

@@ -152,5 +152,13 @@ Public Class PackageRateTests
         Assert.Equal(12, Regex.Matches(body, "<tr style=""height:25px;"">").Count)
         Assert.Contains("Pack 10</td>", body)
         Assert.DoesNotContain("<form", body)
+        Sql("ALTER TABLE PACKAGEMASTER RENAME TO PACKAGEMASTER_HIDDEN")
+        Try
+            answer = Post("btnExportExcel", throughPanel:=False)
+        Finally
+            Sql("ALTER TABLE PACKAGEMASTER_HIDDEN RENAME TO PACKAGEMASTER")
+        End Try
+        Assert.Null(answer.Content.Headers.ContentDisposition)
+        Assert.Contains("ShowError('Warning','Failed to export packages');", answer.Content.ReadAsStringAsync.Result)
     End Sub
 End Class
