@@ -28,6 +28,16 @@ Public Class PackageRateTests
         End Using
     End Sub
 
+    ' Runs a step while the package table can't be read, as when the database fails
+    Private Shared Function WithoutPackageTable(Of T)(ByVal stepToRun As Func(Of T)) As T
+        Sql("ALTER TABLE PACKAGEMASTER RENAME TO PACKAGEMASTER_HIDDEN")
+        Try
+            Return stepToRun()
+        Finally
+            Sql("ALTER TABLE PACKAGEMASTER_HIDDEN RENAME TO PACKAGEMASTER")
+        End Try
+    End Function
+
     ' Keeps the hidden fields that a full page or a partial postback's answer sends
     Private Function Keep(ByVal body As String) As String
         For Each m As Match In Regex.Matches(body, "<input(?=[^>]*type=""hidden"")[^>]*name=""([^""]+)""[^>]*value=""([^""]*)""|\|hiddenField\|([^|]+)\|([^|]*)\|")
@@ -98,12 +108,7 @@ Public Class PackageRateTests
         Open()
         Dim log As String = Path.Combine(Site, "App_Data", "Log.txt")
         File.Delete(log)
-        Sql("ALTER TABLE PACKAGEMASTER RENAME TO PACKAGEMASTER_HIDDEN")
-        Try
-            Assert.Contains("ShowError('Warning','Failed to search packages');", Search())
-        Finally
-            Sql("ALTER TABLE PACKAGEMASTER_HIDDEN RENAME TO PACKAGEMASTER")
-        End Try
+        Assert.Contains("ShowError('Warning','Failed to search packages');", WithoutPackageTable(Function() Search()))
         Assert.Contains("Method : PackageSearch , Exception: 42P01: relation ""packagemaster"" does not exist", File.ReadAllText(log))
     End Sub
 
@@ -152,12 +157,7 @@ Public Class PackageRateTests
         Assert.Equal(12, Regex.Matches(body, "<tr style=""height:25px;"">").Count)
         Assert.Contains("Pack 10</td>", body)
         Assert.DoesNotContain("<form", body)
-        Sql("ALTER TABLE PACKAGEMASTER RENAME TO PACKAGEMASTER_HIDDEN")
-        Try
-            answer = Post("btnExportExcel", throughPanel:=False)
-        Finally
-            Sql("ALTER TABLE PACKAGEMASTER_HIDDEN RENAME TO PACKAGEMASTER")
-        End Try
+        answer = WithoutPackageTable(Function() Post("btnExportExcel", throughPanel:=False))
         Assert.Null(answer.Content.Headers.ContentDisposition)
         Assert.Contains("ShowError('Warning','Failed to export packages');", answer.Content.ReadAsStringAsync.Result)
     End Sub
