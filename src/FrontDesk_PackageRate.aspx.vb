@@ -70,7 +70,6 @@ Public Class FrontDesk_PackageRate
             ElseIf Right(Filter.ToUpper(), 3) = " OR" Then
                 Filter = Filter.Substring(0, (Filter.Length - 3))
             End If
-            Dim DcPackageName As New DataColumn
             dt = objfunctionBLL.GetPackageRate(Filter)
             If IsNothing(dt) Then
                 grdPackageSearch.DataSource = Nothing
@@ -117,11 +116,11 @@ Public Class FrontDesk_PackageRate
         If Not Page.IsPostBack Then
             ddlPackageName.Focus()
             Dim objfunctionBLL As New SettingsBLL
-            Dim objHosDto As New HospitalDto
+            Dim objHosDto As HospitalDto
             Dim hosBl As New HospitalBLL
             Dim ct As New Criteria
             objHosDto = hosBl.Retrieve(ct)(0)
-            hiddecimalcount.Value = CStr(Convert.ToDecimal(objHosDto.HospitalDecimal))
+            hiddecimalcount.Value = CStr(objHosDto.HospitalDecimal)
 
             Dim lstItem As New ListItem("--Select--", "")
             Dim dtpackage As DataTable
